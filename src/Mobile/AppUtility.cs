@@ -35,9 +35,9 @@ namespace USGov
             var httpClient = new HttpClient() { BaseAddress = new Uri(URL) };
             httpClient.DefaultRequestHeaders.Accept.Clear();
             httpClient.DefaultRequestHeaders.Accept.Add(new System.Net.Http.Headers.MediaTypeWithQualityHeaderValue("application/json"));
-            // The JSON body is encoded as ASCII, so any character outside ASCII in a string field
-            // is not sent as typed.
-            var content = new StringContent(JsonConvert.SerializeObject(ContentObj), System.Text.Encoding.ASCII, "application/json");
+            // The JSON body is encoded as UTF-8, so every character in a string field is sent as
+            // typed.
+            var content = new StringContent(JsonConvert.SerializeObject(ContentObj), System.Text.Encoding.UTF8, "application/json");
 
             return await httpClient.PostAsync(URL, content);
         }
