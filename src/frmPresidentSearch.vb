@@ -14,7 +14,7 @@ Public Class frmPresidentSearch
         With Me.lstPartyCombo
             .DataSource = biz.GetList(True)
             .ValueMember = biz.FieldName(bizParty.FieldEnum.PartyId)
-            .DisplayMember = biz.FieldName(bizParty.FieldEnum.Name)
+            .DisplayMember = biz.FieldName(bizParty.FieldEnum.PartyName)
         End With
     End Sub
 
