@@ -35,8 +35,12 @@ Public MustInherit Class bizObject
     End Function
 
     Public Function Load(ByVal Id As Long) As DataTable
-        mTable = GetDataTable("SELECT * FROM " & mTableName & " WHERE " & PrimaryKeyName & " = @Id", New MySqlParameter("@Id", Id))
+        mTable = GetRecord(Id)
         Return mTable
+    End Function
+
+    Private Function GetRecord(ByVal Id As Long) As DataTable
+        Return GetDataTable("SELECT * FROM " & mTableName & " WHERE " & PrimaryKeyName & " = @Id", New MySqlParameter("@Id", Id))
     End Function
 
     Public Sub CreateNew()
@@ -46,8 +50,9 @@ Public MustInherit Class bizObject
     End Sub
 
     ''' <summary>
-    ''' Inserts a new record, leaving empty fields to the database's defaults, and keeps its new id,
-    ''' so that the next Save updates it. A loaded record is updated.
+    ''' Inserts a new record, leaving empty fields to the database's defaults, then reads it back
+    ''' into the same row, its new id and defaults with it, so that the next Save updates it. A
+    ''' loaded record is updated.
     ''' </summary>
     Public Sub Save()
         Dim row As DataRow = mTable.Rows(0)
@@ -63,8 +68,9 @@ Public MustInherit Class bizObject
         Next
 
         If isNew Then
-            row(PrimaryKeyName) = Execute("INSERT INTO " & mTableName & " (" & String.Join(", ", fields) & ") VALUES (" &
-                                          String.Join(", ", fields.Select(Function(f) "@" & f)) & ")", params.ToArray())
+            Dim id As Long = Execute("INSERT INTO " & mTableName & " (" & String.Join(", ", fields) & ") VALUES (" &
+                                     String.Join(", ", fields.Select(Function(f) "@" & f)) & ")", params.ToArray())
+            row.ItemArray = GetRecord(id).Rows(0).ItemArray
         Else
             params.Add(New MySqlParameter("@Id", row(PrimaryKeyName)))
             Execute("UPDATE " & mTableName & " SET " & String.Join(", ", fields.Select(Function(f) f & " = @" & f)) &
