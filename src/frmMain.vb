@@ -32,7 +32,25 @@ Public Class frmMain
 
     End Sub
     Private Sub mnuPartyCreateNew_Click(sender As Object, e As EventArgs) Handles mnuPartyCreateNew.Click
-
+        With New frmPartyEdit
+            .MdiParent = Me
+            .WindowState = FormWindowState.Maximized
+            .ShowForm(0)
+        End With
+    End Sub
+    Private Sub mnuCreateNew_Click(sender As Object, e As EventArgs) Handles mnuCreateNew.Click
+        With New frmPresidentEdit
+            .MdiParent = Me
+            .WindowState = FormWindowState.Maximized
+            .ShowForm(0)
+        End With
+    End Sub
+    Private Sub mnuCreate_Click(sender As Object, e As EventArgs) Handles mnuCreate.Click
+        With New frmStatesEdit
+            .MdiParent = Me
+            .WindowState = FormWindowState.Maximized
+            .ShowForm(0)
+        End With
     End Sub
 
     Private Sub ShowPartyList()
