@@ -1,4 +1,3 @@
-Imports System.Xml.Linq
 Imports CPUFramework
 Imports USGovBizObjects
 
