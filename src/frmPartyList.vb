@@ -26,8 +26,8 @@ Public Class frmPartyList
     Private Sub ShowPartyEdit(PartyId As Long)
         Dim objForm As New frmPartyEdit
 
-        objForm.ShowForm(PartyId)
         objForm.MdiParent = Me.MdiParent
+        objForm.ShowForm(PartyId)
 
         objForm.WindowState = FormWindowState.Maximized
 
