@@ -66,12 +66,11 @@ Public Class frmData
         Dim biz As New BizPresident
         Dim objTable = biz.Load(PresidentId)
         BindGrid(objTable)
-        SetFormTextToPresidentDesc()
+        SetFormTextToPresidentDesc(biz)
     End Sub
 
     'PUTS NAMES IN TITLE BAR
-    Private Sub SetFormTextToPresidentDesc()
-        Dim biz As New BizPresident()
+    Private Sub SetFormTextToPresidentDesc(ByVal biz As BizPresident)
         Dim FormTitle As String = ""
         FormTitle = biz.FirstName & " " & biz.LastName & " " & biz.TermEnd
         Me.Text = FormTitle

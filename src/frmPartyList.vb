@@ -19,6 +19,8 @@ Public Class frmPartyList
     Private Sub gList_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gList.CellDoubleClick
         Dim nId As Long = 0
 
+        ' Double-clicking a column header also raises this event, with RowIndex -1.
+        If e.RowIndex < 0 Then Exit Sub
         nId = mdWindowsUtility.GetPrimaryKeyValueFromGrid(gList, objParty.PrimaryKeyName, e.RowIndex)
         ShowPartyEdit(nId)
     End Sub

@@ -53,6 +53,7 @@ Public Class frmPresidentSearch
                 FormatGrid()
             Else
                 gList.DataSource = .Search(txtCriteria.Text)
+                FormatGrid()
             End If
         End With
     End Sub
@@ -77,6 +78,7 @@ Public Class frmPresidentSearch
     Private Sub gList_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gList.CellDoubleClick
         Dim presidentID As Long
         ' Double-clicking a column header also raises this event, with RowIndex -1.
+        If e.RowIndex < 0 Then Exit Sub
         presidentID = mdWindowsUtility.GetPrimaryKeyValueFromGrid(gList, objPrez.PrimaryKeyName, e.RowIndex)
         ShowPresidentId(presidentID)
     End Sub

@@ -13,14 +13,19 @@ Public Class FormTests
     Private ReadOnly u As String = TestDb.UniqueName("Frm")
 
     Public Sub New()
+        main = New frmMain
+        LogIn(AddressOf main.Show)
+    End Sub
+
+    ''' <summary>Opens a form whose Load logs in, the login answered with OK by a timer.</summary>
+    Private Shared Sub LogIn(ByVal open As Action)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim login = Application.OpenForms.OfType(Of frmCPULogin)().FirstOrDefault(Function(f) f.Visible)
                                If login IsNot Nothing Then login.btnOK.PerformClick()
                            End Sub
         t.Start()
-        main = New frmMain
-        main.Show()
+        open()
         t.Dispose()
     End Sub
 
@@ -42,6 +47,16 @@ Public Class FormTests
     ''' <summary>Raises an event as the window system does on a user's double-click or activation.</summary>
     Private Shared Sub Raise(ByVal ctl As Control, ByVal method As String, ByVal e As EventArgs)
         ctl.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
+    End Sub
+
+    ''' <summary>
+    ''' A double-click on a column header, which Windows' grid passes to CellDoubleClick as row -1
+    ''' (Mono's raises nothing), opens no window.
+    ''' </summary>
+    Private Sub DoubleClickHeader(ByVal frm As Form)
+        Dim before = main.MdiChildren.Length
+        frm.GetType().GetMethod("gList_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New DataGridViewCellEventArgs(0, -1)})
+        Assert.Equal(before, main.MdiChildren.Length)
     End Sub
 
     Private Shared Sub DoubleClickRow(ByVal grid As DataGridView, ByVal name As String, ByVal value As String)
@@ -76,6 +91,7 @@ Public Class FormTests
 
         BizTests.NewParty(u)
         Raise(list, "OnActivated", EventArgs.Empty)
+        DoubleClickHeader(list)
         Assert.Equal(u, Opens(Of frmPartyEdit)(Sub() DoubleClickRow(list.gList, "PartyName", u)).txtPartyName.Text)
     End Sub
 
@@ -110,6 +126,7 @@ Public Class FormTests
         Type(search.txtCriteria, u)
         Click(search.btnAnyCriteria)
         Assert.Equal({u}, Column(search.gList, "LastName"))
+        DoubleClickHeader(search)
 
         Dim edit = Opens(Of frmPresidentEdit)(Sub() DoubleClickRow(search.gList, "LastName", u))
         Assert.Equal({"90", "Ann", u, "1901", "1999", "1941", "1945", u},
@@ -138,6 +155,17 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub DataScreenShowsTheLoadedPresidentInItsTitle()
+        Dim id = BizTests.NewPresident(BizTests.NewParty(u), u).PrimaryTableObj.Rows(0)("PresidentId")
+        Using frm As New frmData
+            LogIn(AddressOf frm.Show)
+            Type(frm.txtPresidentId, CStr(id))
+            Click(frm.btnPresidents)
+            Assert.Equal("Ann " & u & " 1945", frm.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StatesSearchShowsAllAndOpensStates()
         Dim s As New USGovBizObjects.BizStates
         s.CreateNew()
@@ -145,6 +173,7 @@ Public Class FormTests
         s.Save()
         Dim search = Opens(Of frmStatesSearch)(Sub() main.mnuStatesSearch.PerformClick())
         Click(search.btnShowAll)
+        DoubleClickHeader(search)
         Assert.Equal(u, Opens(Of frmStatesEdit)(Sub() DoubleClickRow(search.gList, "States_Name", u)).txtStatesName.Text)
         Assert.Equal("", Opens(Of frmStatesEdit)(Sub() search.btnNew.PerformClick()).txtStatesName.Text)
     End Sub
