@@ -34,7 +34,16 @@ namespace USGov
             lblMsg.Text = "";
             // Posts the current bound model, so edits typed into the Editor reach the service
             // through the PartyName binding.
-            HttpResponseMessage HTTPResponseMsg = await AppUtility.PostObjectToURL("Party", ActionName, _partymodelobj);
+            HttpResponseMessage HTTPResponseMsg;
+            try
+            {
+                HTTPResponseMsg = await AppUtility.PostObjectToURL("Party", ActionName, _partymodelobj);
+            }
+            catch (Exception ex)
+            {
+                lblMsg.Text = "Server Error:   " + ex.Message;
+                return;
+            }
             if (HTTPResponseMsg.IsSuccessStatusCode)
             {
                 // The service's reply replaces the local model and becomes the new binding
@@ -48,11 +57,11 @@ namespace USGov
                 {
                     lblMsg.Text = _partymodelobj.ActionResultMessage;
                 }
-                // Navigation after a delete happens only when the result message is exactly empty;
-                // a null message does not navigate.
+                // After a delete, navigation back to the party list happens only when the result
+                // message is exactly empty; a null message does not navigate.
                 if ((ActionName.Contains("Delete")) & (_partymodelobj.ActionResultMessage == ""))
                 {
-                    await Navigation.PushAsync(new PresidentList());
+                    await Navigation.PopAsync();
                 }
 
             }

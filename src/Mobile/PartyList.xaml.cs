@@ -24,8 +24,7 @@ namespace USGov
         }
 
         /// <summary>
-        /// Async void: callers cannot await it, and an exception rethrown here is not caught by
-        /// OnAppearing.
+        /// Async void: callers cannot await it, so a failed load is shown here in an alert.
         /// </summary>
         private async void LoadData()
         {
@@ -36,7 +35,7 @@ namespace USGov
             }
             catch (Exception ex)
             {
-                throw ex;
+                await DisplayAlert("Server Error", ex.Message, "OK");
             }
             finally
             {

@@ -1,5 +1,6 @@
 using Newtonsoft.Json;
 using System;
+using System.Collections.Generic;
 using System.Linq;
 using System.Net.Http;
 using Xamarin.Forms;
@@ -26,13 +27,23 @@ namespace USGov
             this.BindingContext = _prezmodelobj;
             base.OnAppearing();
             // fetch available party list
-            var partylist = await AppUtility.LoadPartyList();
+            List<PartyModel> partylist;
+            try
+            {
+                partylist = await AppUtility.LoadPartyList();
+            }
+            catch (Exception ex)
+            {
+                lblMsg.Text = "Server Error:   " + ex.Message;
+                return;
+            }
             lstParty.ItemsSource = partylist;
             lstParty.ItemDisplayBinding = new Binding("PartyName");
             if (_prezmodelobj.PartyId > 0)
             {
-                // go through list to find the party, then set picker to that item
-                lstParty.SelectedItem = partylist.First(p => p.PartyId == _prezmodelobj.PartyId);
+                // go through list to find the party, then set picker to that item; a party no
+                // longer listed leaves the picker empty
+                lstParty.SelectedItem = partylist.FirstOrDefault(p => p.PartyId == _prezmodelobj.PartyId);
             }
         }
 
@@ -40,7 +51,16 @@ namespace USGov
         private async void DoAction(string ActionName) //"SavePresidentJson","DeletePresidentJson"
         {
             lblMsg.Text = "";
-            HttpResponseMessage response_msg = await AppUtility.PostObjectToURL("President", ActionName, _prezmodelobj);
+            HttpResponseMessage response_msg;
+            try
+            {
+                response_msg = await AppUtility.PostObjectToURL("President", ActionName, _prezmodelobj);
+            }
+            catch (Exception ex)
+            {
+                lblMsg.Text = "Server Error:   " + ex.Message;
+                return;
+            }
             if (response_msg.IsSuccessStatusCode)
             {
                 var jsonstring = await response_msg.Content.ReadAsStringAsync();
@@ -58,7 +78,7 @@ namespace USGov
                 if ((ActionName.Contains("Delete")) && (_prezmodelobj.ActionResultMessage == ""))
                 {
                     //go back to list
-                    await Navigation.PushAsync(new PresidentList());
+                    await Navigation.PopAsync();
                 }
             }
             else

@@ -29,8 +29,7 @@ namespace USGov
         }
 
         /// <summary>
-        /// Async void, so callers cannot await it; an exception rethrown here is not returned to
-        /// OnAppearing.
+        /// Async void, so callers cannot await it; a failed load is shown here in an alert.
         /// </summary>
         private async void LoadData()
         {
@@ -49,8 +48,7 @@ namespace USGov
             }
             catch (Exception ex)
             {
-                // Rethrowing with "throw ex" restarts the stack trace at this line.
-                throw ex;
+                await DisplayAlert("Server Error", ex.Message, "OK");
             }
             finally
             {

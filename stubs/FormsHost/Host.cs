@@ -1,6 +1,7 @@
 // A stand-in for the Xamarin.Forms platform (Android/iOS), which is not available here. It does the
 // platform's part and no more: creates the app, raises Appearing on the page that comes to the top,
-// passes the user's taps and typing to the controls, and shows the top page as text.
+// passes the user's taps and typing to the controls, and shows the top page as text, with any alert
+// the app raised, answered with its button.
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -17,6 +18,7 @@ namespace FormsHost
         private readonly MainLoop _loop = new MainLoop();
         private NavigationPage _nav;
         private Page _top;
+        private readonly List<string> _alerts = new List<string>();
 
         /// <summary>
         /// Creates the app as a platform does and returns its first page as text. The service
@@ -29,6 +31,11 @@ namespace FormsHost
                 Device.PlatformServices = new PlatformServices(_loop);
                 DependencyService.RegisterSingleton<ISystemResourcesProvider>(new SystemResources());
                 AppUtility.AppURL = Environment.GetEnvironmentVariable("USGOV_SERVICE_URL") ?? "http://localhost:5080/";
+                MessagingCenter.Subscribe<Page, AlertArguments>(this, "Xamarin.SendAlert", (page, alert) =>
+                {
+                    _alerts.Add(alert.Title + ": " + alert.Message);
+                    alert.SetResult(true);
+                });
                 var app = new App();
                 _nav = (NavigationPage)app.MainPage;
                 _nav.Pushed += (s, e) => ShowTop();
@@ -104,6 +111,7 @@ namespace FormsHost
         {
             _top?.SendDisappearing();
             _top = _nav.CurrentPage;
+            ((IVisualElementController)_top).IsPlatformEnabled = true;
             _top.SendAppearing();
         }
 
@@ -140,6 +148,11 @@ namespace FormsHost
                         break;
                 }
             }
+            foreach (string alert in _alerts)
+            {
+                text.Append("alert: " + alert + "\n");
+            }
+            _alerts.Clear();
             foreach (string error in _loop.Errors)
             {
                 text.Append("error: " + error + "\n");

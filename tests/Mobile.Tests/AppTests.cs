@@ -92,7 +92,7 @@ namespace Mobile.Tests
             string page = Go("tap Party List", "select " + used, "tap Delete");
             Assert.StartsWith("== PartyEdit ==", page);
             Assert.Contains("foreign key constraint fails", page);
-            Assert.StartsWith("== PresidentList ==", Go("tap Parties", "select " + free, "tap Delete"));
+            Assert.StartsWith("== PartyList ==", Go("tap Parties", "select " + free, "tap Delete"));
             page = Go("tap Parties");
             Assert.DoesNotContain("row: " + free + "\n", page);
             AssertLines(page, "row: " + used);
@@ -103,6 +103,17 @@ namespace Mobile.Tests
         {
             Start(_service.Url + "missing/");
             Assert.Matches("label: Server Error: +Not Found\n", Go("tap Party List", "tap New Party...", "type 1 " + _tag + " Lost", "tap Save"));
+        }
+
+        [Fact]
+        public void UnreachableServiceShowsServerErrorOnListsAndEditPages()
+        {
+            Start("http://localhost:1/");
+            Assert.Matches("alert: Server Error: Connection refused", Go("tap Party List"));
+            Assert.Matches("label: Server Error: +Connection refused", Go("tap New Party...", "tap Save"));
+            Assert.Matches("alert: Server Error: Connection refused", Go("tap Presidents"));
+            Assert.Matches("label: Server Error: +Connection refused", Go("tap New President..."));
+            Assert.Matches("label: Server Error: +Connection refused", Go("tap Delete"));
         }
 
         [Fact]
@@ -131,6 +142,19 @@ namespace Mobile.Tests
             page = Go("tap Delete");
             Assert.StartsWith("== PresidentList ==", page);
             Assert.DoesNotContain("row: Ed " + _tag, page);
+        }
+
+        [Fact]
+        public void PresidentWhosePartyIsNoLongerListedOpensWithNoPartyChosen()
+        {
+            long gone = Party(_tag + " Gone"), kept = Party(_tag + " Kept");
+            _service.Sql("INSERT INTO President (PartyId, FirstName, LastName) VALUES (@p0, 'Cy', @p1)", gone, _tag);
+            Go("tap President List");
+            _service.Sql("UPDATE President SET PartyId = @p0 WHERE PartyId = @p1", kept, gone);
+            _service.Sql("DELETE FROM Party WHERE PartyId = @p0", gone);
+            string page = Go("select Cy " + _tag);
+            Assert.Matches("picker: .*" + _tag + " Kept.* \\| chosen: \n", page);
+            Assert.DoesNotContain("\nerror: ", page);
         }
     }
 }
