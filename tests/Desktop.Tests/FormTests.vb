@@ -45,8 +45,8 @@ Public Class FormTests
     End Function
 
     ''' <summary>Raises an event as the window system does on a user's double-click or activation.</summary>
-    Private Shared Sub Raise(ByVal ctl As Control, ByVal method As String, ByVal e As EventArgs)
-        ctl.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
+    Private Shared Sub Raise(ByVal ctl As Control, ByVal method As String, ByVal ParamArray args() As Object)
+        ctl.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, args)
     End Sub
 
     ''' <summary>
@@ -55,7 +55,7 @@ Public Class FormTests
     ''' </summary>
     Private Sub DoubleClickHeader(ByVal frm As Form)
         Dim before = main.MdiChildren.Length
-        frm.GetType().GetMethod("gList_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New DataGridViewCellEventArgs(0, -1)})
+        Raise(frm, "gList_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(0, -1))
         Assert.Equal(before, main.MdiChildren.Length)
     End Sub
 
