@@ -30,17 +30,17 @@ Partial Class frmMain
         Me.mnuPartyCreateNew = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPresident = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPresidentSearch = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuCreateNew = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuStatesList = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPresidentCreateNew = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuStates = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuStatesSearch = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuCreate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuStatesCreateNew = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsMain = New System.Windows.Forms.ToolStrip()
         Me.btnPartyList = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnPresidentSearch = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnStatesSearch = New System.Windows.Forms.ToolStripButton()
-        Me.mmnuReports = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuReports = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuMain.SuspendLayout()
         Me.tsMain.SuspendLayout()
         Me.SuspendLayout()
@@ -49,7 +49,7 @@ Partial Class frmMain
         '
         Me.mnuMain.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.mnuMain.ImageScalingSize = New System.Drawing.Size(32, 32)
-        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuParty, Me.mnuPresident, Me.mnuStatesList, Me.mmnuReports})
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuParty, Me.mnuPresident, Me.mnuStates, Me.mnuReports})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
         Me.mnuMain.Name = "mnuMain"
         Me.mnuMain.Size = New System.Drawing.Size(834, 53)
@@ -76,7 +76,7 @@ Partial Class frmMain
         '
         'mnuPresident
         '
-        Me.mnuPresident.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPresidentSearch, Me.mnuCreateNew})
+        Me.mnuPresident.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPresidentSearch, Me.mnuPresidentCreateNew})
         Me.mnuPresident.Name = "mnuPresident"
         Me.mnuPresident.Size = New System.Drawing.Size(165, 49)
         Me.mnuPresident.Text = "President"
@@ -87,18 +87,18 @@ Partial Class frmMain
         Me.mnuPresidentSearch.Size = New System.Drawing.Size(289, 50)
         Me.mnuPresidentSearch.Text = "Search"
         '
-        'mnuCreateNew
+        'mnuPresidentCreateNew
         '
-        Me.mnuCreateNew.Name = "mnuCreateNew"
-        Me.mnuCreateNew.Size = New System.Drawing.Size(289, 50)
-        Me.mnuCreateNew.Text = "Create New"
+        Me.mnuPresidentCreateNew.Name = "mnuPresidentCreateNew"
+        Me.mnuPresidentCreateNew.Size = New System.Drawing.Size(289, 50)
+        Me.mnuPresidentCreateNew.Text = "Create New"
         '
-        'mnuStatesList
+        'mnuStates
         '
-        Me.mnuStatesList.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuStatesSearch, Me.mnuCreate})
-        Me.mnuStatesList.Name = "mnuStatesList"
-        Me.mnuStatesList.Size = New System.Drawing.Size(117, 49)
-        Me.mnuStatesList.Text = "States"
+        Me.mnuStates.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuStatesSearch, Me.mnuStatesCreateNew})
+        Me.mnuStates.Name = "mnuStates"
+        Me.mnuStates.Size = New System.Drawing.Size(117, 49)
+        Me.mnuStates.Text = "States"
         '
         'mnuStatesSearch
         '
@@ -106,11 +106,11 @@ Partial Class frmMain
         Me.mnuStatesSearch.Size = New System.Drawing.Size(289, 50)
         Me.mnuStatesSearch.Text = "Search"
         '
-        'mnuCreate
+        'mnuStatesCreateNew
         '
-        Me.mnuCreate.Name = "mnuCreate"
-        Me.mnuCreate.Size = New System.Drawing.Size(289, 50)
-        Me.mnuCreate.Text = "Create New"
+        Me.mnuStatesCreateNew.Name = "mnuStatesCreateNew"
+        Me.mnuStatesCreateNew.Size = New System.Drawing.Size(289, 50)
+        Me.mnuStatesCreateNew.Text = "Create New"
         '
         'tsMain
         '
@@ -160,11 +160,11 @@ Partial Class frmMain
         Me.btnStatesSearch.Size = New System.Drawing.Size(212, 49)
         Me.btnStatesSearch.Text = "States Search"
         '
-        'mmnuReports
+        'mnuReports
         '
-        Me.mmnuReports.Name = "mmnuReports"
-        Me.mmnuReports.Size = New System.Drawing.Size(127, 49)
-        Me.mmnuReports.Text = "Report"
+        Me.mnuReports.Name = "mnuReports"
+        Me.mnuReports.Size = New System.Drawing.Size(127, 49)
+        Me.mnuReports.Text = "Report"
         '
         'frmMain
         '
@@ -197,13 +197,13 @@ Partial Class frmMain
     Friend WithEvents btnPresidentSearch As ToolStripButton
     Friend WithEvents mnuPresident As ToolStripMenuItem
     Friend WithEvents mnuPresidentSearch As ToolStripMenuItem
-    Friend WithEvents mnuCreateNew As ToolStripMenuItem
+    Friend WithEvents mnuPresidentCreateNew As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
     Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
-    Friend WithEvents mnuStatesList As ToolStripMenuItem
+    Friend WithEvents mnuStates As ToolStripMenuItem
     Friend WithEvents mnuStatesSearch As ToolStripMenuItem
-    Friend WithEvents mnuCreate As ToolStripMenuItem
+    Friend WithEvents mnuStatesCreateNew As ToolStripMenuItem
     Friend WithEvents btnStatesSearch As ToolStripButton
-    Friend WithEvents mmnuReports As ToolStripMenuItem
+    Friend WithEvents mnuReports As ToolStripMenuItem
 End Class
 End Namespace

@@ -38,14 +38,14 @@ Public Class frmMain
             .ShowForm(0)
         End With
     End Sub
-    Private Sub mnuCreateNew_Click(sender As Object, e As EventArgs) Handles mnuCreateNew.Click
+    Private Sub mnuPresidentCreateNew_Click(sender As Object, e As EventArgs) Handles mnuPresidentCreateNew.Click
         With New frmPresidentEdit
             .MdiParent = Me
             .WindowState = FormWindowState.Maximized
             .ShowForm(0)
         End With
     End Sub
-    Private Sub mnuCreate_Click(sender As Object, e As EventArgs) Handles mnuCreate.Click
+    Private Sub mnuStatesCreateNew_Click(sender As Object, e As EventArgs) Handles mnuStatesCreateNew.Click
         With New frmStatesEdit
             .MdiParent = Me
             .WindowState = FormWindowState.Maximized
@@ -104,7 +104,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub mmnuReports_Click(sender As Object, e As EventArgs) Handles mmnuReports.Click
+    Private Sub mnuReports_Click(sender As Object, e As EventArgs) Handles mnuReports.Click
 
         Dim oForm As Form
 

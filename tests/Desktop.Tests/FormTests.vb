@@ -138,7 +138,7 @@ Public Class FormTests
     <Fact>
     Public Sub PresidentCreateNewSavesWithPartyThenUpdatesThenDeletes()
         Dim partyId = BizTests.NewParty(u)
-        Dim edit = Opens(Of frmPresidentEdit)(Sub() main.mnuCreateNew.PerformClick())
+        Dim edit = Opens(Of frmPresidentEdit)(Sub() main.mnuPresidentCreateNew.PerformClick())
         edit.lstParty.Focus()
         edit.lstParty.SelectedValue = CInt(partyId)
         For Each box In {edit.txtNumber, edit.txtFirstName, edit.txtLastName, edit.txtYearBorn, edit.txtYearDied, edit.txtTermStart, edit.txtTermEnd}
@@ -180,7 +180,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub StatesCreateNewSavesThenUpdatesThenDeletes()
-        Dim edit = Opens(Of frmStatesEdit)(Sub() main.mnuCreate.PerformClick())
+        Dim edit = Opens(Of frmStatesEdit)(Sub() main.mnuStatesCreateNew.PerformClick())
         For Each box In {edit.txtStatesName, edit.txtStateCode, edit.txtPopulation, edit.txtRepublicanVotes, edit.txtDemocratVote}
             Type(box, If(box Is edit.txtStatesName, u, "5"))
         Next
