@@ -71,9 +71,7 @@ Public Class frmData
 
     'PUTS NAMES IN TITLE BAR
     Private Sub SetFormTextToPresidentDesc(ByVal biz As BizPresident)
-        Dim FormTitle As String = ""
-        FormTitle = biz.FirstName & " " & biz.LastName & " " & biz.TermEnd
-        Me.Text = FormTitle
+        Me.Text = biz.FirstName & " " & biz.LastName & " " & biz.TermEnd
     End Sub
 
     'DELETE PRESIDENT

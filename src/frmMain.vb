@@ -91,9 +91,6 @@ Public Class frmMain
     End Sub
     Private Sub ShowStatesList()
 
-        Dim objStatesSearch As frmStatesSearch
-
-        objStatesSearch = New frmStatesSearch
         With My.Forms.frmStatesSearch
 
             .MdiParent = Me

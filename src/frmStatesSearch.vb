@@ -21,7 +21,7 @@ Public Class frmStatesSearch
     Private Sub gList_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gList.CellDoubleClick
 		' Double-clicking a column header also raises this event, with RowIndex -1.
 		If e.RowIndex < 0 Then Exit Sub
-		Dim StatesId As Integer = CInt(CPUFramework.mdWindowsUtility.GetPrimaryKeyValueFromGrid(gList, objStates.PrimaryKeyName, e.RowIndex))
+		Dim StatesId As Long = CPUFramework.mdWindowsUtility.GetPrimaryKeyValueFromGrid(gList, objStates.PrimaryKeyName, e.RowIndex)
 		showStatesId(StatesId)
 	End Sub
 
