@@ -1,18 +1,18 @@
 Namespace USGov
 Module mdGeneric
     Public Sub Login()
-        Dim frmx As New CPUFramework.frmCPULogin
+        Dim frmLogin As New CPUFramework.frmCPULogin
 
         ' A cancelled or failed login ends the whole application.
-        If Not frmx.ShowForm(My.Settings.dbserverlive, My.Settings.dbdatabaselive, My.Settings.dbusernamelive, My.Settings.dbpasswordlive) Then
+        If Not frmLogin.ShowForm(My.Settings.dbserverlive, My.Settings.dbdatabaselive, My.Settings.dbusernamelive, My.Settings.dbpasswordlive) Then
             End
         End If
 
         ' The values entered at login then replace the saved connection settings.
-        My.Settings.dbserver = frmx.ServerName
-        My.Settings.dbdatabase = frmx.Database
-        My.Settings.dbusername = frmx.UserName
-        My.Settings.dbpassword = frmx.Password
+        My.Settings.dbserver = frmLogin.ServerName
+        My.Settings.dbdatabase = frmLogin.Database
+        My.Settings.dbusername = frmLogin.UserName
+        My.Settings.dbpassword = frmLogin.Password
 
     End Sub
 
