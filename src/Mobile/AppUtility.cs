@@ -44,10 +44,9 @@ namespace USGov
 
         public static async Task<List<PartyModel>> LoadPartyList()
         {
-            string XData = await GetContentFromURL("Party", "PartyListJson");
-            List<PartyModel> PartyList = new List<PartyModel>();
+            string strContent = await GetContentFromURL("Party", "PartyListJson");
             // On a response body of "null" this yields null, not an empty list.
-            PartyList = JsonConvert.DeserializeObject<List<PartyModel>>(XData);
+            List<PartyModel> PartyList = JsonConvert.DeserializeObject<List<PartyModel>>(strContent);
             return PartyList;
         }
 

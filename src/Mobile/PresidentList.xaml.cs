@@ -39,10 +39,8 @@ namespace USGov
             {
                 string strContent = await AppUtility.GetContentFromURL("President", "PresidentListJson");
 
-                List<PresidentModel> PrezList = new List<PresidentModel>();
-                // This replaces the empty list created above; the result is null when the response
-                // body is the JSON literal null.
-                PrezList = JsonConvert.DeserializeObject<List<PresidentModel>>(strContent);
+                // The result is null when the response body is the JSON literal null.
+                List<PresidentModel> PrezList = JsonConvert.DeserializeObject<List<PresidentModel>>(strContent);
 
                 lstPrez.ItemsSource = PrezList;
             }
