@@ -3,7 +3,7 @@ Imports MySqlConnector
 Imports USGov
 
 ''' <summary>
-''' Each desktop job through the program's own forms, from a main window opened as the program
+''' Each desktop task through the program's own forms, from a main window opened as the program
 ''' opens it: its login is answered with OK by a timer.
 ''' </summary>
 Public Class FormTests
