@@ -50,12 +50,11 @@ Public Class frmPresidentSearch
         With objPrez
             If PerField Then
                 gList.DataSource = .Search(partyId, GetNumber(txtNum), txtFirstName.Text, txtLastName.Text, GetNumber(txtYearBorn), GetNumber(txtYearDied), GetNumber(txtTermStart), GetNumber(txtTermEnd))
-                FormatGrid()
             Else
                 gList.DataSource = .Search(txtCriteria.Text)
-                FormatGrid()
             End If
         End With
+        FormatGrid()
     End Sub
 
     Private Function GetNumber(ByVal textBox As TextBox) As Integer
