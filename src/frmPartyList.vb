@@ -29,6 +29,7 @@ Public Class frmPartyList
         Dim objForm As New frmPartyEdit
 
         objForm.MdiParent = Me.MdiParent
+        AddHandler objForm.FormClosed, AddressOf frmPartyList_Activated
         objForm.ShowForm(PartyId)
 
         objForm.WindowState = FormWindowState.Maximized

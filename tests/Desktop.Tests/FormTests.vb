@@ -87,7 +87,12 @@ Public Class FormTests
         Dim list = Opens(Of frmPartyList)(Sub() main.mnuPartyList.PerformClick())
         Assert.True(list.gList.ReadOnly)
         Assert.Equal("Party Name", list.gList.Columns("PartyName").HeaderText)
-        Assert.Equal("", Opens(Of frmPartyEdit)(Sub() list.btnNew.PerformClick()).txtPartyName.Text)
+        Dim edit = Opens(Of frmPartyEdit)(Sub() list.btnNew.PerformClick())
+        Assert.Equal("", edit.txtPartyName.Text)
+        Type(edit.txtPartyName, u & "New")
+        Click(edit.btnSave)
+        edit.Close()
+        Assert.Contains(u & "New", Column(list.gList, "PartyName"))
 
         BizTests.NewParty(u)
         Raise(list, "OnActivated", EventArgs.Empty)
